@@ -1,0 +1,141 @@
+Imports GREENSMETA.DB
+Imports System.Math
+Imports GREENSMETA.AnimatedThread
+Imports GREENSMETA.Form_otchet
+
+Partial Public Class Form_estimates
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills the graded coefficient cells 6 to 15 of each object row from the count in cell 2 and
+    ''' writes their sum to popravoch_koef. The loop stops one short of the last row, so the last
+    ''' row is never filled or recalculated.
+    ''' </summary>
+    Public Sub raschet_koef2()
+        For i As Integer = 0 To DG_2TOU.RowCount - 2
+
+
+            ' Empty or DBNull cells 2 to 5 become "0", so the comparisons below never see a
+            ' missing value.
+            If (IsDBNull(DG_2TOU.Rows(i).Cells(2).Value) = True Or IsNothing(DG_2TOU.Rows(i).Cells(2).Value) = True) Then
+                DG_2TOU.Rows(i).Cells(2).Value = "0"
+            End If
+
+            If (IsDBNull(DG_2TOU.Rows(i).Cells(3).Value) = True Or IsNothing(DG_2TOU.Rows(i).Cells(3).Value) = True) Then
+                DG_2TOU.Rows(i).Cells(3).Value = "0"
+            End If
+
+            If (IsDBNull(DG_2TOU.Rows(i).Cells(4).Value) = True Or IsNothing(DG_2TOU.Rows(i).Cells(4).Value) = True) Then
+                DG_2TOU.Rows(i).Cells(4).Value = "0"
+            End If
+
+            If (IsDBNull(DG_2TOU.Rows(i).Cells(5).Value) = True Or IsNothing(DG_2TOU.Rows(i).Cells(5).Value) = True) Then
+                DG_2TOU.Rows(i).Cells(5).Value = "0"
+            End If
+
+            ' Cell 2 holds a string such as "3". The late-bound comparison converts it to a
+            ' number, so text that is not numeric would throw here.
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 1) Then
+                DG_2TOU.Rows(i).Cells(6).Value = 1
+            Else
+                DG_2TOU.Rows(i).Cells(6).Value = 0
+            End If
+
+            ' Each step adds a smaller amount: 1 for the first object, then 0.8, 0.6 and 0.4, then
+            ' 0.2 for each from the fifth to the tenth. Counts above 10 add nothing more.
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 2) Then
+                DG_2TOU.Rows(i).Cells(7).Value = 0.8
+            Else
+                DG_2TOU.Rows(i).Cells(7).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 3) Then
+                DG_2TOU.Rows(i).Cells(8).Value = 0.6
+            Else
+                DG_2TOU.Rows(i).Cells(8).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 4) Then
+                DG_2TOU.Rows(i).Cells(9).Value = 0.4
+            Else
+                DG_2TOU.Rows(i).Cells(9).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 5) Then
+                DG_2TOU.Rows(i).Cells(10).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(10).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 6) Then
+                DG_2TOU.Rows(i).Cells(11).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(11).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 7) Then
+                DG_2TOU.Rows(i).Cells(12).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(12).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 8) Then
+                DG_2TOU.Rows(i).Cells(13).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(13).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 9) Then
+                DG_2TOU.Rows(i).Cells(14).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(14).Value = 0
+            End If
+
+            If (DG_2TOU.Rows(i).Cells(2).Value >= 10) Then
+                DG_2TOU.Rows(i).Cells(15).Value = 0.2
+            Else
+                DG_2TOU.Rows(i).Cells(15).Value = 0
+            End If
+
+            ' The sum is a cumulative scale: a count of 3 gives 1 + 0.8 + 0.6 = 2.4, and 10 or
+            ' more gives 4.0. A count of 0 or less gives 0. Cells 6 to 15 are all set above, so
+            ' none of them is empty here.
+            DG_2TOU.Rows(i).Cells("popravoch_koef").Value = DG_2TOU.Rows(i).Cells(6).Value + DG_2TOU.Rows(i).Cells(7).Value + DG_2TOU.Rows(i).Cells(8).Value + DG_2TOU.Rows(i).Cells(9).Value + DG_2TOU.Rows(i).Cells(10).Value + DG_2TOU.Rows(i).Cells(11).Value + DG_2TOU.Rows(i).Cells(12).Value + DG_2TOU.Rows(i).Cells(13).Value + DG_2TOU.Rows(i).Cells(14).Value + DG_2TOU.Rows(i).Cells(15).Value
+
+        Next
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' En_Ev stays False while rows are rebuilt and is set back before the explicit refresh at
+        ' the end.
+        En_Ev = False
+        ' The last row is the totals row added at the end of this handler. It is removed so the
+        ' new object lands above it, then re-added once the new row is filled in.
+        DG_2TOU.Rows.RemoveAt(DG_2TOU.Rows.Count - 1)
+        DG_2TOU.Rows.Add()
+
+        ' Renumbers every row, which are all object rows while the totals row is absent, and makes
+        ' them editable.
+        For i As Integer = 0 To DG_2TOU.RowCount - 1
+            DG_2TOU.Rows(i).Cells(0).Value = i + 1
+            DG_2TOU.Rows(i).ReadOnly = False
+        Next
+
+        ' The name uses the new row count: with 3 rows the new one is "Объект 3".
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(1).Value = "Объект " & CStr(DG_2TOU.RowCount)
+        ' A default count of 1 gives the new object a correction factor of 1.
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(2).Value = "1"
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(3).Value = "1"
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(4).Value = "1"
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(5).Value = "0"
+        raschet_koef2()
+        DG_2TOU.Rows.Add()
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).Cells(1).Value = "ИТОГО:"
+        ' The totals row is re-added last and locked so it stays below every object row.
+        DG_2TOU.Rows(DG_2TOU.RowCount - 1).ReadOnly = True
+        En_Ev = True
+
+        ' Both arguments are Nothing, so the handler must not read sender or e.
+        DG_2TOU_CellValueChanged(Nothing, Nothing)
+    End Sub
+End Class

@@ -1,0 +1,147 @@
+Partial Public Class Form_estimates
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Form_estimates_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        Dim f = New Form_about
+        f.ShowDialog()
+        ' Cancelling stops the form from entering its default help mode after the About dialog
+        ' closes.
+        e.Cancel = True
+    End Sub
+
+    Private Sub Form_estimates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' check_trial returns the days left. Zero or less closes the form.
+        Dim a = check_trial()
+        If a > 0 Then
+            Me.Text = "GreenSmeta: Разработка технической документации на АСУТП. Пробный период (осталось дней): " & CStr(a)
+            ' In trial mode the last tab page is removed.
+            TabControl1.TabPages.Remove(TabControl1.TabPages.Item(TabControl1.TabPages.Count - 1))
+
+            LOAD_tables_and_settings()
+
+            ' En_Ev is set only after the tables and settings are loaded. The four handlers are
+            ' then called directly, with Nothing for both arguments, to fill in the initial
+            ' values.
+            En_Ev = True
+            DG_2TOU_CellValueChanged(Nothing, Nothing)
+            Kompl_dok_Base_LinkClicked(Nothing, Nothing)
+            Kompl_dok_ALL_LinkClicked(Nothing, Nothing)
+            TabPage2_Leave(Nothing, Nothing)
+        Else
+            MsgBox("Период пробной версии истек.")
+            Me.Close()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the cost grid from scratch. It has one row per document ticked in DG_3SP, followed
+    ''' by three total rows. The section totals and Кобч text boxes must already hold numbers,
+    ''' because CDbl cannot convert empty or non-numeric text.
+    ''' </summary>
+    Sub РАСЧЕТ_СТОИМОСТЬ_ДОКУМЕНТОВ()
+
+        ' Clearing the columns also removes all rows, so calling this again does not duplicate
+        ' anything.
+        DG_stoimost_dok.Columns.Clear()
+        DG_stoimost_dok.Columns.Add("number", "№")
+        DG_stoimost_dok.Columns.Add("naimen", "Наименование документа")
+        DG_stoimost_dok.Columns.Add("kod", "Код документа")
+        DG_stoimost_dok.Columns.Add("chast", "Часть проектной документации")
+        DG_stoimost_dok.Columns.Add("stady", "Стадия")
+        DG_stoimost_dok.Columns.Add("price", "Цена, рублей")
+        ' The header takes the resource unit current at call time.
+        DG_stoimost_dok.Columns.Add("price_in_kolvo", "Трудоёмкость в " + ед_измерения_ресурса)
+
+
+        Dim price_in_kolvo_summ As Double = 0
+
+        For i = 0 To DG_3SP.Rows.Count - 1
+            If CBool(DG_3SP.Rows(i).Cells("razrab_dok").Value) Then
+                DG_stoimost_dok.Rows.Add()
+                DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("number").Value = DG_3SP.Rows(i).Cells("number").Value
+                DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("stady").Value = DG_3SP.Rows(i).Cells("stadiya").Value
+                DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("naimen").Value = DG_3SP.Rows(i).Cells("naimen_dok").Value
+                DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("kod").Value = DG_3SP.Rows(i).Cells("kod_dok").Value
+                DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("chast").Value = DG_3SP.Rows(i).Cells("chast_proekt_dok").Value
+
+                ' Sections are matched by exact text. A row whose section matches none of the
+                ' seven names gets no price.
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Предпроектная часть" Then
+                    ' Price is the section total divided by that section's Кобч value, times the
+                    ' document weight, rounded to 2 places. Example: ИТОГО_ТЗ 10000, Кобч_ТЗ 4,
+                    ' ves 1.5 gives 3,750.00.
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ТЗ.Text) / CDbl(Кобч_ТЗ.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Общесистемные решения" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ОР.Text) / CDbl(Кобч_ОР.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Организационное обеспечение" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ОО.Text) / CDbl(Кобч_ОО.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Информационное обеспечение" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ИО.Text) / CDbl(Кобч_ИО.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Техническое обеспечение" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ТО.Text) / CDbl(Кобч_ТО.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Математическое обеспечение" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_МО.Text) / CDbl(Кобч_МО.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+                If DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = "Программное обеспечение" Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = Format(Math.Round(CDbl(ИТОГО_ПО.Text) / CDbl(Кобч_ПО.Text) * DG_3SP.Rows(i).Cells("ves").Value, 2), "#,##0.00")
+                End If
+
+                ' A zero resource price shows 0 labour rather than dividing by zero.
+                If IsNothing(Цена_ресурса) Or Цена_ресурса = 0 Then
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price_in_kolvo").Value = 0
+                Else
+                    ' The price cell holds formatted text, which is converted back to a number for
+                    ' this division. Example: 3,750.00 / 1250 gives 3.00.
+                    DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price_in_kolvo").Value = Format(Math.Round(DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value / Цена_ресурса, 2), "#,##0.00")
+                End If
+                ' This adds up the rounded per-row values, so the total matches the figures shown
+                ' in the rows.
+                price_in_kolvo_summ += CDbl(DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price_in_kolvo").Value)
+            End If
+        Next
+
+        ' The totals rows copy the text boxes as they are and are not summed from the grid. The
+        ' price total and the labour total can therefore come from different sources.
+        DG_stoimost_dok.Rows.Add()
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("naimen").Value = "ИТОГО в текущих ценах, с без НДС:"
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = ИТОГО_Знач.Text
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price_in_kolvo").Value = price_in_kolvo_summ
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("naimen").Style.Font = New Font(DG_stoimost_dok.DefaultCellStyle.Font, FontStyle.Bold)
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Style.Font = New Font(DG_stoimost_dok.DefaultCellStyle.Font, FontStyle.Bold)
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price_in_kolvo").Style.Font = New Font(DG_stoimost_dok.DefaultCellStyle.Font, FontStyle.Bold)
+
+        DG_stoimost_dok.Rows.Add()
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("naimen").Value = "НДС 18%:"
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = НДС.Text
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).DefaultCellStyle.Font = New Font(DG_stoimost_dok.DefaultCellStyle.Font, FontStyle.Bold)
+
+
+        DG_stoimost_dok.Rows.Add()
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("naimen").Value = "ИТОГО в текущих ценах, с учетом НДС:"
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).Cells("price").Value = ИТОГО_С_НДС.Text
+        DG_stoimost_dok.Rows(DG_stoimost_dok.Rows.Count - 1).DefaultCellStyle.Font = New Font(DG_stoimost_dok.DefaultCellStyle.Font, FontStyle.Bold)
+
+        DG_stoimost_dok.Columns("number").Width = 40
+        DG_stoimost_dok.Columns("stady").Width = 60
+        DG_stoimost_dok.Columns("naimen").Width = 400
+        DG_stoimost_dok.Columns("kod").Width = 90
+        DG_stoimost_dok.Columns("chast").Width = 200
+        DG_stoimost_dok.Columns("price").Width = 100
+        DG_stoimost_dok.Columns("price_in_kolvo").Width = 100
+
+        DG_stoimost_dok.Columns("price").DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomRight
+        DG_stoimost_dok.Columns("price_in_kolvo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomRight
+        DG_stoimost_dok.Columns("number").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        ' Sorting is disabled so the three total rows stay below the document rows.
+        For i = 0 To DG_stoimost_dok.Columns.Count - 1
+            DG_stoimost_dok.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+        Next
+    End Sub
+
+End Class

@@ -1,0 +1,99 @@
+Partial Public Class Form_estimates
+    Inherits System.Windows.Forms.Form
+
+    Public Sub kolontituli(apl, WS)
+        Dim val_k As Object, val_dat As String
+
+        val_k = GC_DLL.reklama1 & vbLf & GC_DLL.reklama2
+
+
+        val_dat = ""
+
+        val_dat = val_k
+        ' Any failing property is skipped and the rest are still applied.
+        On Error Resume Next
+
+        ' Page setup changes are held back until PrintCommunication is set True again.
+        apl.PrintCommunication = False
+        With WS.PageSetup
+
+            .PrintErrors = 0
+
+            ' With odd/even and first-page footers both on, the plain LeftFooter and related
+            ' properties below apply only to odd pages after the first, so all three sets are
+            ' filled.
+            .OddAndEvenPagesHeaderFooter = True
+            .DifferentFirstPageHeaderFooter = True
+            .ScaleWithDocHeaderFooter = True
+            .AlignMarginsHeaderFooter = True
+
+            ' "&G" places the header picture; "&P/&N" prints page and total, e.g. "3/12".
+            .FirstPage.LeftHeader.Text = "&G  "
+            .FirstPage.LeftFooter.Text = val_dat
+            .FirstPage.CenterFooter.Text = ""
+            .FirstPage.RightFooter.Text = "&P/&N  "
+
+            .EvenPage.LeftHeader.Text = ""
+            .EvenPage.CenterHeader.Text = ""
+            .EvenPage.LeftFooter.Text = val_dat
+            .EvenPage.CenterFooter.Text = ""
+            .EvenPage.RightFooter.Text = "&P/&N  "
+
+            .LeftHeader = ""
+            .CenterHeader = ""
+            .LeftFooter = val_dat
+            .CenterFooter = ""
+            .RightFooter = "&P/&N  "
+
+
+            ' 1.5 inches is 108 points.
+            .TopMargin = apl.InchesToPoints(1.5)
+            .BottomMargin = apl.InchesToPoints(1.5)
+        End With
+        apl.PrintCommunication = True
+
+    End Sub
+    Private Sub TabPage8_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage8.Leave
+        ед_измерения_ресурса = Smeta_resurs_ed_izm.Text
+        Цена_ресурса = Smeta_resurs_cena_res.Value
+    End Sub
+    Function check_trial() As Integer
+        Dim rez As Integer
+        Dim date1, date2 As DateTime
+        Dim vv = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\MSCF", "PathS", Nothing)
+        If Not vv Is Nothing Then
+            date1 = GC_DLL.get_date(vv)
+            date2 = Date.Now()
+            Dim interval2 = date1.Subtract(date2)
+            ' Past the stored date the count is held at 0, never negative.
+            If interval2.Days < 0 Then
+                rez = 0
+
+            Else
+                rez = interval2.Days
+            End If
+        Else
+            My.Computer.Registry.CurrentUser.CreateSubKey("HKEY_CURRENT_USER\Software\Microsoft\MSCF")
+            date2 = Date.Now()
+            date1 = date2.AddDays(61)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\MSCF", "PathS", GC_DLL.shifr_date(Format(date1, "ddMMyyyy")))
+            Dim interval2 = date1.Subtract(date2)
+            ' First run reports 60 days: 61 minus 1.
+            rez = interval2.Days - 1
+        End If
+        Return rez
+    End Function
+
+
+
+    Private Sub Smeta_resurs_ed_izm_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Smeta_resurs_ed_izm.TextChanged
+        ед_измерения_ресурса = Smeta_resurs_ed_izm.Text
+
+    End Sub
+
+    Private Sub Smeta_resurs_cena_res_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Smeta_resurs_cena_res.ValueChanged
+        Цена_ресурса = Smeta_resurs_cena_res.Value
+    End Sub
+
+
+End Class
