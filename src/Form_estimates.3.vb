@@ -138,4 +138,26 @@ Partial Public Class Form_estimates
         ' Both arguments are Nothing, so the handler must not read sender or e.
         DG_2TOU_CellValueChanged(Nothing, Nothing)
     End Sub
+
+    ''' <summary>
+    ''' Пересчитывает поправочные коэффициенты, пишет суммы количеств в строку ИТОГО (последнюю) и
+    ''' проверяет, что сумма переменных и управляющих воздействий не равна нулю.
+    ''' </summary>
+    Private Sub DG_2TOU_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DG_2TOU.CellValueChanged
+        If En_Ev = False Or DG_2TOU.RowCount = 0 Then Exit Sub
+        ' Ячейки, записанные ниже, снова вызывают это событие: до конца записи En_Ev остается False.
+        En_Ev = False
+        raschet_koef2()
+        Dim itogo As Integer = DG_2TOU.RowCount - 1
+        For j As Integer = 2 To 5
+            Dim summa As Integer = 0
+            For i As Integer = 0 To itogo - 1
+                summa += CInt(DG_2TOU.Rows(i).Cells(j).Value)
+            Next
+            DG_2TOU.Rows(itogo).Cells(j).Value = summa
+        Next
+        enable_to_result = CInt(DG_2TOU.Rows(itogo).Cells(4).Value) + CInt(DG_2TOU.Rows(itogo).Cells(5).Value) <> 0
+        Lab2_obekti_upr.Visible = Not enable_to_result
+        En_Ev = True
+    End Sub
 End Class

@@ -487,13 +487,13 @@ Partial Public Class Form_estimates
             "Автоматизированный диалоговый режим"
 
         DG_Fact4.Columns.Item("oboznach").ReadOnly = True
-        ' Column lookup by name ignores case, so "Factory" finds the column added as "factory".
-        DG_Fact4.Columns.Item("Factory").ReadOnly = True
+        ' The column is looked up by the name it was added under: Mono's lookup by name is case-sensitive.
+        DG_Fact4.Columns.Item("factory").ReadOnly = True
         For i As Integer = 0 To DG_Fact4.Columns.Count - 1
             DG_Fact4.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         DG_Fact4.Columns("oboznach").Visible = False
-        DG_Fact4.Columns("Factory").Width = 350
+        DG_Fact4.Columns("factory").Width = 350
         DG_Fact4.Columns("znacheniya").Width = 700
         DG_Fact4.DefaultCellStyle.WrapMode = DataGridViewTriState.True
 
@@ -530,5 +530,16 @@ Partial Public Class Form_estimates
         Кинф_Знач.Text = Mid(Date_cen_koef_infl.Text, Len(Date_cen_koef_infl.Text) - 5, 5)
     End Sub
 
+    ''' <summary>
+    ''' Таблицы формы в цветах фирменного стиля.
+    ''' </summary>
+    Private Sub format_style_tables()
+        For Each dg As DataGridView In {DG_2TOU, DG_3SP, DG_Fact4, DG_PK5_1, DG_PK5_2, DG_PK5_3, DG_6proekt, DG_cena_razrab, DG_stoimost_dok}
+            dg.BackgroundColor = LIGHT_GROWN
+            dg.ColumnHeadersDefaultCellStyle.BackColor = BRIROBEX_GREEN
+            dg.ColumnHeadersDefaultCellStyle.ForeColor = Color.White
+            dg.DefaultCellStyle.SelectionBackColor = BRIROBEX_GREEN
+        Next
+    End Sub
 
 End Class

@@ -144,4 +144,94 @@ Partial Public Class Form_estimates
         Next
     End Sub
 
+#Region "Страница 3: состав проектной документации"
+    ' Комплекты из частей проектной документации: ссылка на странице и часть, все документы которой она отмечает.
+    Private ReadOnly chasti_komplektov As New Dictionary(Of String, String) From {
+        {"ТЗ", "Предпроектная часть"},
+        {"МО", "Математическое обеспечение"},
+        {"ПО", "Программное обеспечение"}}
+
+    ' Прочие стандартные комплекты: ссылка на странице и номера документов (estimates_3SP.number).
+    Private ReadOnly nomera_komplektov As New Dictionary(Of String, Integer()) From {
+        {"Базовый+", {1, 3, 4, 5, 7, 9, 10, 11, 12, 13, 14, 15, 19, 20, 21}},
+        {"Стандарт", {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 19, 20, 21, 22}},
+        {"МИПО", {19, 20, 21, 22}},
+        {"ПМИ", {6}},
+        {"ЗЗИ", {17}},
+        {"Смета", {18}}}
+
+    ''' <summary>
+    ''' Отмечает в DG_3SP ровно те документы, для строки k которых v_komplekte(k) истинно, и
+    ''' пересчитывает признаки выбранных частей.
+    ''' </summary>
+    Private Sub vibrat_komplekt(ByVal v_komplekte As Func(Of Integer, Boolean))
+        DG_3SP.EndEdit()
+        For k = 0 To DG_3SP.Rows.Count - 1
+            DG_3SP.Rows(k).Cells("razrab_dok").Value = v_komplekte(k)
+        Next
+        TabPage2_Leave(Nothing, Nothing)
+    End Sub
+
+    ' Базовый комплект: документы, отмеченные в БД (razrab_dok), которые LOAD хранит в arr_table3(k, 1).
+    Private Sub Kompl_dok_Base_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles Kompl_dok_Base.LinkClicked
+        vibrat_komplekt(Function(k) CBool(arr_table3(k, 1)))
+    End Sub
+
+    Private Sub Kompl_dok_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles Kompl_dok_Base_pl.LinkClicked,
+            Kompl_dok_Standart.LinkClicked, Kompl_dok_TZ.LinkClicked, Kompl_dok_MO.LinkClicked, Kompl_dok_PO.LinkClicked,
+            Kompl_dok_MIPO.LinkClicked, Kompl_dok_PMI.LinkClicked, Kompl_dok_ZZI.LinkClicked, Kompl_dok_Smeta.LinkClicked
+        Dim komplekt As String = CType(sender, LinkLabel).Text
+        If chasti_komplektov.ContainsKey(komplekt) Then
+            vibrat_komplekt(Function(k) arr_table3(k, 6).ToString = chasti_komplektov(komplekt))
+        Else
+            vibrat_komplekt(Function(k) nomera_komplektov(komplekt).Contains(CInt(arr_table3(k, 2))))
+        End If
+    End Sub
+
+    Private Sub Kompl_dok_ALL_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles Kompl_dok_ALL.LinkClicked
+        For Each row As DataGridViewRow In DG_3SP.Rows
+            row.Visible = True
+        Next
+    End Sub
+
+    Private Sub Kompl_dok_Pokazat_vibrannie_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles Kompl_dok_Pokazat_vibrannie.LinkClicked
+        DG_3SP.EndEdit()
+        For Each row As DataGridViewRow In DG_3SP.Rows
+            row.Visible = CBool(row.Cells("razrab_dok").Value)
+        Next
+    End Sub
+
+    ' Кнопка "Подробнее": описание документа из скрытого столбца description.
+    Private Sub DG_3SP_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DG_3SP.CellContentClick
+        If e.RowIndex < 0 OrElse DG_3SP.Columns(e.ColumnIndex).Name <> "descr_btn" Then Exit Sub
+        Dim d As New Dialog_descriptions
+        d.Text = DG_3SP.Rows(e.RowIndex).Cells("naimen_dok").Value.ToString
+        d.descriptions.Text = DG_3SP.Rows(e.RowIndex).Cells("description").Value.ToString
+        d.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Признаки выбранных частей проектной документации по отмеченным документам; их читает РАСЧЕТ_6ПРОЕКТ.
+    ''' </summary>
+    Private Sub TabPage2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage2.Leave
+        DG_3SP.EndEdit()
+        выбрано_ТЗ = vibrana_chast("Предпроектная часть")
+        выбрано_ОР = vibrana_chast("Общесистемные решения")
+        выбрано_ОО = vibrana_chast("Организационное обеспечение")
+        выбрано_ИО = vibrana_chast("Информационное обеспечение")
+        выбрано_ТО = vibrana_chast("Техническое обеспечение")
+        выбрано_МО = vibrana_chast("Математическое обеспечение")
+        выбрано_ПО = vibrana_chast("Программное обеспечение")
+        выбрано_что_то_кроме_ТЗ = выбрано_ОР Or выбрано_ОО Or выбрано_ИО Or выбрано_ТО Or выбрано_МО Or выбрано_ПО
+    End Sub
+
+    Private Function vibrana_chast(ByVal chast As String) As Boolean
+        For i = 0 To DG_3SP.Rows.Count - 1
+            If CBool(DG_3SP.Rows(i).Cells("razrab_dok").Value) AndAlso DG_3SP.Rows(i).Cells("chast_proekt_dok").Value.ToString = chast Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+#End Region
 End Class

@@ -103,7 +103,6 @@ Partial Public Class Form_estimates
     'ОБЩИЕ ПЕРЕМЕННЫЕ ДЛЯ РЕСУРСОВ СМЕТЫ
 
     '13.08.2018 Массив третьей таблицы
-    Private arr_table3 As Object(,)
     ''' <summary>
     ''' k_table3 starts at 0 and is not tied to the size of arr_table3 by anything in this
     ''' declaration. Keep the two consistent where either is changed.
