@@ -67,7 +67,7 @@ Partial Class Dialog_date
         '
         Me.MonthCalendar1.FirstDayOfWeek = System.Windows.Forms.Day.Monday
         Me.MonthCalendar1.Location = New System.Drawing.Point(5, 15)
-        Me.MonthCalendar1.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
+        Me.MonthCalendar1.MaxDate = New Date(9998, 12, 31, 0, 0, 0, 0)
         Me.MonthCalendar1.MaxSelectionCount = 1
         Me.MonthCalendar1.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.MonthCalendar1.Name = "MonthCalendar1"

@@ -160,4 +160,49 @@ Partial Public Class Form_estimates
         Lab2_obekti_upr.Visible = Not enable_to_result
         En_Ev = True
     End Sub
+
+    ' Удаляет выбранный объект; строку ИТОГО и последний объект не удаляет.
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If DG_2TOU.CurrentRow Is Nothing OrElse DG_2TOU.CurrentRow.Index = DG_2TOU.RowCount - 1 OrElse DG_2TOU.RowCount <= 2 Then
+            Exit Sub
+        End If
+        En_Ev = False
+        DG_2TOU.Rows.RemoveAt(DG_2TOU.CurrentRow.Index)
+        For i As Integer = 0 To DG_2TOU.RowCount - 2
+            DG_2TOU.Rows(i).Cells(0).Value = i + 1
+        Next
+        raschet_koef2()
+        En_Ev = True
+        DG_2TOU_CellValueChanged(Nothing, Nothing)
+    End Sub
+
+    ' Столбцы 2-5 имеют тип UInt16: введенное значение, которое им не является, ячейка не принимает.
+    Private Sub DG_2TOU_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs) Handles DG_2TOU.DataError
+        MsgBox("Введите целое число от 0 до 65535.")
+        DG_2TOU.CancelEdit()
+        e.ThrowException = False
+    End Sub
+
+    ' Ячейки Mono не берут тип UInt16 у столбца и приняли бы любой текст: такое значение идет в DataError до записи.
+    Private Sub DG_2TOU_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs) Handles DG_2TOU.CellValidating
+        If DG_2TOU.Columns(e.ColumnIndex).ValueType Is GetType(UInt16) AndAlso Not UInt16.TryParse(CStr(e.FormattedValue), Nothing) Then
+            e.Cancel = True
+            DG_2TOU_DataError(sender, New DataGridViewDataErrorEventArgs(New FormatException(), e.ColumnIndex, e.RowIndex, DataGridViewDataErrorContexts.Commit))
+        End If
+    End Sub
+
+    ' Последнее введенное значение учитывается и при уходе с таблицы или со страницы.
+    Private Sub DG_2TOU_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DG_2TOU.Leave, TabPage1.Leave
+        DG_2TOU.EndEdit()
+        DG_2TOU_CellValueChanged(Nothing, Nothing)
+    End Sub
+
+    ' Подсказки к столбцам таблицы объектов.
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked,
+            LinkLabel2.LinkClicked, LinkLabel3.LinkClicked, LinkLabel4.LinkClicked
+        If sender Is LinkLabel1 Then MsgBox(ВСПЛЫВАЮЩАЯ_ПОДСКАЗКА_2ОБЪЕКТЫ_ОПЕРАЦИЯ)
+        If sender Is LinkLabel2 Then MsgBox(ВСПЛЫВАЮЩАЯ_ПОДСКАЗКА_2ОБЪЕКТЫ_ПЕРЕМЕННАЯ)
+        If sender Is LinkLabel3 Then MsgBox(ВСПЛЫВАЮЩАЯ_ПОДСКАЗКА_2ОБЪЕКТЫ_УПР_ВОЗД)
+        If sender Is LinkLabel4 Then MsgBox(ВСПЛЫВАЮЩАЯ_ПОДСКАЗКА_2ОБЪЕКТЫ_КОЛИЧЕСТВО)
+    End Sub
 End Class

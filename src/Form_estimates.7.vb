@@ -95,5 +95,24 @@ Partial Public Class Form_estimates
         Цена_ресурса = Smeta_resurs_cena_res.Value
     End Sub
 
+#Region "Страница 1: о проекте"
+    Private Sub Btn_select_date_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_select_date.Click
+        Dim d As New Dialog_date
+        If d.ShowDialog() = DialogResult.OK Then
+            TB_data.Text = Format(d.MonthCalendar1.SelectionStart, "dd.MM.yyyy")
+        End If
+    End Sub
 
+    ' Номер коммерческого предложения по дате и времени нажатия.
+    Private Sub Btn_make_nomer_kp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_make_nomer_kp.Click
+        TB_number.Text = "КП-" & Format(Date.Now, "ddMMyy-HHmmss")
+    End Sub
+
+    ' Название проекта в заголовке каждой страницы.
+    Private Sub TB_Projekt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB_Projekt.TextChanged
+        For Each lab In {Lab_proekt2, Lab_proekt3, Lab_proekt4, Lab_proekt5, Lab_proekt6, Lab_proekt7, Lab_proekt8}
+            lab.Text = TB_Projekt.Text
+        Next
+    End Sub
+#End Region
 End Class
