@@ -234,4 +234,103 @@ Partial Public Class Form_estimates
         Return False
     End Function
 #End Region
+
+#Region "Переходы по страницам и результаты"
+    Private Sub btn_dalee_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles btn_dalee.LinkClicked
+        TabControl1.SelectedIndex += 1
+    End Sub
+
+    Private Sub btn_nazad_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles btn_nazad.LinkClicked, LinkLabel49.LinkClicked
+        TabControl1.SelectedIndex -= 1
+    End Sub
+
+    ' На первой странице нет "<<Назад", на странице результатов свои кнопки.
+    Private Sub TabPage_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.Enter, TabPage2.Enter,
+            TabPage3.Enter, TabPage4.Enter, TabPage5.Enter, TabPage6.Enter, TabPage8.Enter
+        btn_nazad.Visible = sender IsNot TabPage8
+        Panel_rezult.Visible = sender Is TabPage7
+        Panel13.Visible = sender IsNot TabPage7
+    End Sub
+
+    ' Результаты считаются только для объектов с переменными или управляющими воздействиями.
+    Private Sub TabPage7_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage7.Enter
+        TabPage_Enter(TabPage7, e)
+        If enable_to_result = False Then
+            MsgBox(Lab2_obekti_upr.Text)
+            ' Другую страницу выбирают, когда переход на эту закончен.
+            BeginInvoke(Sub() TabControl1.SelectedTab = TabPage1)
+            Exit Sub
+        End If
+        TabPage11_Enter(Nothing, Nothing)
+        РАСЧЕТ_СТОИМОСТЬ_ДОКУМЕНТОВ()
+    End Sub
+
+    Private Sub TabPage11_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage11.Enter
+        Кинф_Знач.Text = Mid(Date_cen_koef_infl.Text, Len(Date_cen_koef_infl.Text) - 5, 5)
+        РАСЧЕТ_6ПРОЕКТ()
+        zapolnit_cena_razrab()
+    End Sub
+
+    Private Sub TabPage12_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage12.Enter
+        РАСЧЕТ_СТОИМОСТЬ_ДОКУМЕНТОВ()
+    End Sub
+
+    Private Sub Btn_cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_cancel.Click
+        Me.Close()
+    End Sub
+
+    ' Цепочка цены разработки, как ее показывает Panel7: обозначение, подпись к шагу и начало имен его полей.
+    Private ReadOnly cepochka_ceni As String(,) = {
+        {"Бч", "Label10", "Бч"}, {"Кч", "Label18", "Кч"}, {"Sч", "Label20", "Sч"}, {"Цбч", "Label22", "Цбч"},
+        {"Цкч", "Label24", "Цкч"}, {"Кинф", "Label26", "Кинф"}, {"Цинф", "Label28", "Цинф"}, {"Кобч", "Label31", "Кобч"},
+        {"Цдог.ч", "Label33", "Цдог_ч"}, {"Кст", "Label35", "Кст"}, {"Цдог.ст", "Label37", "Цдог_ст"},
+        {"Кдог.з", "Label39", "Кдог_з"}, {"ИТОГО", "Label42", "ИТОГО"}, {"НДС", "Label43", "НДС"},
+        {"ИТОГО с НДС", "Label44", "ИТОГО_С_НДС"}}
+    Private ReadOnly chasti_proekta As String() = {"ТЗ", "ОР", "ОО", "ИО", "ТО", "МО", "ПО"}
+    ' Пока DG_cena_razrab заполняется, его CellValueChanged ничего не делает.
+    Private zapolnenie_ceni As Boolean = False
+
+    ''' <summary>
+    ''' Показывает в DG_cena_razrab цепочку цены из полей Panel7 (триал убирает TabPage9 с Panel7):
+    ''' по строке на шаг, по столбцу на часть проекта и "Значение". Изменять можно только Sч частей.
+    ''' </summary>
+    Private Sub zapolnit_cena_razrab()
+        zapolnenie_ceni = True
+        If DG_cena_razrab.Columns.Count = 0 Then
+            DG_cena_razrab.Columns.Add("oboznach", "Обозначение")
+            DG_cena_razrab.Columns.Add("naimen", "Наименование")
+            For Each chast In chasti_proekta
+                DG_cena_razrab.Columns.Add(chast, chast)
+            Next
+            DG_cena_razrab.Columns.Add("Знач", Label30.Text)
+            DG_cena_razrab.Columns("naimen").Width = 350
+            For i = 0 To cepochka_ceni.GetUpperBound(0)
+                DG_cena_razrab.Rows.Add(cepochka_ceni(i, 0), Panel7.Controls(cepochka_ceni(i, 1)).Text)
+                For Each cell As DataGridViewCell In DG_cena_razrab.Rows(i).Cells
+                    cell.ReadOnly = Not (cepochka_ceni(i, 0) = "Sч" And chasti_proekta.Contains(cell.OwningColumn.Name))
+                    If Not cell.ReadOnly Then cell.Style.BackColor = цвет_доступных_для_изменения_ячеек
+                Next
+            Next
+            For Each col As DataGridViewColumn In DG_cena_razrab.Columns
+                col.SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+        End If
+        For i = 0 To cepochka_ceni.GetUpperBound(0)
+            For Each chast In chasti_proekta.Concat({"Знач"})
+                Dim pole = If(Panel7.Controls(cepochka_ceni(i, 2) & "_" & chast), Controls.Find(cepochka_ceni(i, 2) & "_" & chast, True).FirstOrDefault())
+                If chast = "Знач" And pole Is Nothing Then pole = Panel7.Controls(cepochka_ceni(i, 2))
+                DG_cena_razrab.Rows(i).Cells(chast).Value = If(pole Is Nothing, "", pole.Text)
+            Next
+        Next
+        zapolnenie_ceni = False
+    End Sub
+
+    ' Измененная базовая цена балла (Sч) идет в свое поле, и цена пересчитывается.
+    Private Sub DG_cena_razrab_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DG_cena_razrab.CellValueChanged
+        If zapolnenie_ceni Then Exit Sub
+        Panel7.Controls("Sч_" & DG_cena_razrab.Columns(e.ColumnIndex).Name).Text = DG_cena_razrab.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+        РАСЧЕТ_6ПРОЕКТ()
+        zapolnit_cena_razrab()
+    End Sub
+#End Region
 End Class
