@@ -53,6 +53,36 @@ Partial Public Class Form_estimates
         apl.PrintCommunication = True
 
     End Sub
+    ''' <summary>
+    ''' Смета в Excel: данные проекта со страницы 1 и стоимость документов, как ее показывает
+    ''' DG_stoimost_dok, с итоговыми строками; лист называется по проекту, если имя допустимо.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim apl = CreateObject("Excel.Application")
+        Dim WS = apl.Workbooks.Add().Worksheets(1)
+        If TB_Projekt.Text <> "" And proverka_na_dopustimie_simvoli_dlya_imeni_lista(TB_Projekt.Text) Then
+            WS.Name = TB_Projekt.Text
+        End If
+        Dim stroka As Integer = 0
+        For Each pole In {({Label45.Text, TB_Projekt.Text}), ({Label46.Text, TB_Zakazchik.Text}), ({Label48.Text, TB_number.Text}),
+                          ({Label49.Text, TB_data.Text}), ({Label47.Text, TB_meneger.Text})}
+            stroka += 1
+            WS.Cells(stroka, 1).Value = pole(0)
+            WS.Cells(stroka, 2).Value = pole(1)
+        Next
+        stroka += 2
+        For j = 0 To DG_stoimost_dok.Columns.Count - 1
+            WS.Cells(stroka, j + 1).Value = DG_stoimost_dok.Columns(j).HeaderText
+        Next
+        For Each row As DataGridViewRow In DG_stoimost_dok.Rows
+            stroka += 1
+            For j = 0 To DG_stoimost_dok.Columns.Count - 1
+                WS.Cells(stroka, j + 1).Value = row.Cells(j).Value
+            Next
+        Next
+        kolontituli(apl, WS)
+        apl.Visible = True
+    End Sub
     Private Sub TabPage8_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage8.Leave
         ед_измерения_ресурса = Smeta_resurs_ed_izm.Text
         Цена_ресурса = Smeta_resurs_cena_res.Value
