@@ -69,8 +69,8 @@ Public Class ResultsTests
     Sub Another_period_changes_the_prices_by_the_ratio_of_the_indices()
         Dim f = Results()
         Try
-            f.Date_cen_koef_infl.SelectedIndex = f.Date_cen_koef_infl.Items.Count - 1
             f.TabControl2.SelectedTab = f.TabPage12
+            f.Date_cen_koef_infl.SelectedIndex = f.Date_cen_koef_infl.Items.Count - 1
             f.TabControl2.SelectedTab = f.TabPage11
             Application.DoEvents()
             Assert.Equal(25.81, Chain(f, "Кинф", "Знач"))
