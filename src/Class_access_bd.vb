@@ -89,6 +89,7 @@ s1:
             Do While myreader.Read = True
                 kolichestvo_k += 1
             Loop
+            myreader.Close()
             If kolichestvo_k > 0 Then
                 zapros_on_update = "update users_db set kolvo_obrasheniy=kolvo_obrasheniy+1 where user_login=? and user_pass=?"
                 mycommand = Nothing

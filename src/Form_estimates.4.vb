@@ -365,11 +365,12 @@ Partial Public Class Form_estimates
             access_BD.connect_close()
 
         Else
-            ' Me.Close does not leave this method. The code after End If still runs and builds the
-            ' factor grid and inflation list on the closing form.
+            ' Me.Close does not leave this method, so it is left here: nothing more is built on
+            ' the closing form.
             MsgBox("Убедитель, что файл БД находится в одной папке с программой GreenSmeta.")
             My.Forms.splashgs.Close()
             Me.Close()
+            Exit Sub
         End If
         DG_Fact4.Columns.Add("oboznach", "Обозначение")
         DG_Fact4.Columns.Add("factory", "Факторы")

@@ -29,8 +29,8 @@ Partial Public Class Form_estimates
         Dim index_matrix As Integer = -1
         Dim DicTranslate As New Dictionary(Of String, String)
 
-        ' Everything after this block reads keys that are only added inside it. If the "Price"
-        ' connection is not made, the first DicTranslate lookup in the sums throws.
+        ' Everything after this block reads keys that are only added inside it, so without the
+        ' "Price" connection (connect_to_bd has already said so) nothing is calculated.
         If Not IsNothing(access_bd.connect_to_bd("Price", True, "", "")) Then
 
             Dim datatable_bd As New DataTable
@@ -1166,6 +1166,8 @@ Partial Public Class Form_estimates
             ' All database reads are done by this point. What follows works only on matrix,
             ' DicTranslate and the form fields.
             access_bd.connect_close()
+        Else
+            Exit Sub
         End If
 
         ' These totals are filled while the grid is written below, from the Ф rows only.

@@ -37,9 +37,11 @@ Partial Public Class Form_estimates
     ''' <summary>
     ''' Rebuilds the cost grid from scratch. It has one row per document ticked in DG_3SP, followed
     ''' by three total rows. The section totals and Кобч text boxes must already hold numbers,
-    ''' because CDbl cannot convert empty or non-numeric text.
+    ''' because CDbl cannot convert empty or non-numeric text: until РАСЧЕТ_6ПРОЕКТ has filled
+    ''' them (it can't without the database) nothing is done.
     ''' </summary>
     Sub РАСЧЕТ_СТОИМОСТЬ_ДОКУМЕНТОВ()
+        If ИТОГО_Знач.Text = "" Then Exit Sub
 
         ' Clearing the columns also removes all rows, so calling this again does not duplicate
         ' anything.

@@ -11,6 +11,8 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Friend ReadOnly Sqlite As SqliteConnection
         Private ReadOnly file As String = ""
+        ' As in OLE DB, a reader that is still open keeps the connection from any other command.
+        Friend OpenReader As OleDbDataReader
 
         ''' <summary>
         ''' Takes the file (data source) and the mode (read, or read-write) from an OLE DB
@@ -61,6 +63,7 @@ Namespace Global.System.Data.OleDb
         ''' is bracketed, as Jet's dialect also allows.
         ''' </summary>
         Friend Function ToSqlite() As SqliteCommand
+            If Connection.OpenReader IsNot Nothing Then Throw New InvalidOperationException("The connection is busy: a data reader on it is still open.")
             Dim parts = CommandText.Split("'"c)
             For i = 0 To parts.Length - 1 Step 2
                 parts(i) = Regex.Replace(parts(i), "\bTO\b", "[TO]")
@@ -73,7 +76,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(ToSqlite().ExecuteReader())
+            Connection.OpenReader = New OleDbDataReader(ToSqlite().ExecuteReader(), Connection)
+            Return Connection.OpenReader
         End Function
 
         Public Function ExecuteNonQuery() As Integer
@@ -91,9 +95,16 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbDataReader
         Private ReadOnly reader As SqliteDataReader
+        Private ReadOnly connection As OleDbConnection
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
+        Friend Sub New(ByVal reader As SqliteDataReader, ByVal connection As OleDbConnection)
             Me.reader = reader
+            Me.connection = connection
+        End Sub
+
+        Public Sub Close()
+            reader.Close()
+            connection.OpenReader = Nothing
         End Sub
 
         Public Function Read() As Boolean

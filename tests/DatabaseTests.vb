@@ -6,7 +6,9 @@ Public Class DatabaseTests
     Sub Writing_needs_a_known_user_and_counts_each_connection()
         Dim db As New Class_access_bd
         Assert.Null(db.connect_to_bd("Price", False, "smetchik", "wrong"))
-        Assert.NotNull(db.connect_to_bd("Price", False, "smetchik", "greensmeta"))
+        Dim con As Object = Nothing
+        Assert.Empty(Dialogs(Sub() con = db.connect_to_bd("Price", False, "smetchik", "greensmeta")))
+        Assert.NotNull(con)
         Dim count = Function() CInt(db.read_on_zapros("select kolvo_obrasheniy from users_db where user_login='smetchik'").Rows(0)(0))
         Dim before = count()
         db.connect_close()

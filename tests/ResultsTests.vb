@@ -1,3 +1,5 @@
+Imports System.IO
+
 Public Class ResultsTests
 
     Private Shared Function Results() As Form_estimates
@@ -109,6 +111,24 @@ Public Class ResultsTests
             Assert.Same(f.TabPage1, f.TabControl1.SelectedTab)
             Assert.Equal(0, f.DG_cena_razrab.Rows.Count)
         Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub A_database_lost_before_the_results_is_reported_and_nothing_is_priced()
+        Dim f = OpenForm()
+        Dim mdb = AppDomain.CurrentDomain.BaseDirectory & "greensmeta.mdb"
+        File.Move(mdb, mdb & ".away")
+        Try
+            Dim messages = Dialogs(Sub()
+                                       f.TabControl1.SelectedTab = f.TabPage7
+                                       Application.DoEvents()
+                                   End Sub)
+            Assert.Equal({"Ошибка подключения к БД."}, messages)
+            Assert.Equal("", f.ИТОГО_Знач.Text)
+        Finally
+            File.Move(mdb & ".away", mdb)
             f.Dispose()
         End Try
     End Sub
