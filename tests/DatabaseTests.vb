@@ -36,16 +36,12 @@ Public Class DatabaseTests
 
     <Fact>
     Sub A_missing_database_file_is_not_opened()
-        Dim mdb = AppDomain.CurrentDomain.BaseDirectory & "greensmeta.mdb"
-        File.Move(mdb, mdb & ".away")
-        Try
-            Dim con As Object = New Object
-            Dim messages = Dialogs(Sub() con = New Class_access_bd().connect_to_bd("Price", True))
-            Assert.Null(con)
-            Assert.Equal({"Ошибка подключения к БД."}, messages)
-            Assert.False(File.Exists(mdb))
-        Finally
-            File.Move(mdb & ".away", mdb)
-        End Try
+        WithoutDatabase(Sub()
+                            Dim con As Object = New Object
+                            Dim messages = Dialogs(Sub() con = New Class_access_bd().connect_to_bd("Price", True))
+                            Assert.Null(con)
+                            Assert.Equal({"Ошибка подключения к БД."}, messages)
+                            Assert.False(File.Exists(PriceDatabase))
+                        End Sub)
     End Sub
 End Class

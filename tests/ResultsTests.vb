@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class ResultsTests
 
     Private Shared Function Results() As Form_estimates
@@ -118,17 +116,16 @@ Public Class ResultsTests
     <Fact>
     Sub A_database_lost_before_the_results_is_reported_and_nothing_is_priced()
         Dim f = OpenForm()
-        Dim mdb = AppDomain.CurrentDomain.BaseDirectory & "greensmeta.mdb"
-        File.Move(mdb, mdb & ".away")
         Try
-            Dim messages = Dialogs(Sub()
-                                       f.TabControl1.SelectedTab = f.TabPage7
-                                       Application.DoEvents()
-                                   End Sub)
-            Assert.Equal({"Ошибка подключения к БД."}, messages)
-            Assert.Equal("", f.ИТОГО_Знач.Text)
+            WithoutDatabase(Sub()
+                                Dim messages = Dialogs(Sub()
+                                                           f.TabControl1.SelectedTab = f.TabPage7
+                                                           Application.DoEvents()
+                                                       End Sub)
+                                Assert.Equal({"Ошибка подключения к БД."}, messages)
+                                Assert.Equal("", f.ИТОГО_Знач.Text)
+                            End Sub)
         Finally
-            File.Move(mdb & ".away", mdb)
             f.Dispose()
         End Try
     End Sub

@@ -16,6 +16,19 @@ Module Ui
         Return f
     End Function
 
+    ''' <summary>The price database beside the program, where Class_access_bd opens it.</summary>
+    Friend ReadOnly PriceDatabase As String = AppDomain.CurrentDomain.BaseDirectory & "greensmeta.mdb"
+
+    ''' <summary>Runs the action with the price database moved away, then puts it back.</summary>
+    Sub WithoutDatabase(ByVal action As Action)
+        IO.File.Move(PriceDatabase, PriceDatabase & ".away")
+        Try
+            action()
+        Finally
+            IO.File.Move(PriceDatabase & ".away", PriceDatabase)
+        End Try
+    End Sub
+
     Sub Click(ByVal link As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
