@@ -1383,100 +1383,100 @@ Partial Public Class Form_estimates
         Dim Kch_OR As Double = summ_К2_6_OR * K1_umnogenie_OR
 
         ' Same rule as the ТЗ block, over the _OO keys.
-        Dim summ_К2_6_00 As Double = 1
+        Dim summ_К2_6_OO As Double = 1
         If CDbl(DicTranslate("К2_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К2_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К2_OO")) - 1)
         End If
         If CDbl(DicTranslate("К3_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К3_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К3_OO")) - 1)
         End If
         If CDbl(DicTranslate("К4_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К4_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К4_OO")) - 1)
         End If
         If CDbl(DicTranslate("К5_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К5_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К5_OO")) - 1)
         End If
         If CDbl(DicTranslate("К6_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К6_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К6_OO")) - 1)
         End If
         If CDbl(DicTranslate("К7_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К7_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К7_OO")) - 1)
         End If
         If CDbl(DicTranslate("К8_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К8_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К8_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К9.1_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.1_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.1_OO")) - 1)
         End If
         If CDbl(DicTranslate("К9.2_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.2_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.2_OO")) - 1)
         End If
         If CDbl(DicTranslate("К9.3_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.3_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.3_OO")) - 1)
         End If
         If CDbl(DicTranslate("К9.4_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.4_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.4_OO")) - 1)
         End If
         If CDbl(DicTranslate("К9.5_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.5_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.5_OO")) - 1)
         End If
         If CDbl(DicTranslate("К9.6_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К9.6_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К9.6_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К10.1_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.1_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.1_OO")) - 1)
         End If
         If CDbl(DicTranslate("К10.2_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.2_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.2_OO")) - 1)
         End If
         If CDbl(DicTranslate("К10.3_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.3_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.3_OO")) - 1)
         End If
         If CDbl(DicTranslate("К10.4_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.4_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.4_OO")) - 1)
         End If
         If CDbl(DicTranslate("К10.5_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.5_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.5_OO")) - 1)
         End If
         If CDbl(DicTranslate("К10.6_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К10.6_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К10.6_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К12_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К12_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К12_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К13_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К13_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К13_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К14_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К14_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К14_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К15_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К15_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К15_OO")) - 1)
         End If
 
         If CDbl(DicTranslate("К16_OO")) > 1 Then
-            summ_К2_6_00 = summ_К2_6_00 + (CDbl(DicTranslate("К16_OO")) - 1)
+            summ_К2_6_OO = summ_К2_6_OO + (CDbl(DicTranslate("К16_OO")) - 1)
         End If
 
         'Дальше идет перемножение коэффициентов
         'столбец коэффициентов 1 умноженный на 11 на 12 если больше 0, если 12 меньше 1 то перемножаю
-        Dim K1_umnogenie_00 As Double = 1
+        Dim K1_umnogenie_OO As Double = 1
         If CDbl(DicTranslate("К1_OO")) > 0 Then
-            K1_umnogenie_00 *= CDbl(DicTranslate("К1_OO"))
+            K1_umnogenie_OO *= CDbl(DicTranslate("К1_OO"))
         End If
         If CDbl(DicTranslate("К11_OO")) > 0 Then
-            K1_umnogenie_00 *= CDbl(DicTranslate("К11_OO"))
+            K1_umnogenie_OO *= CDbl(DicTranslate("К11_OO"))
         End If
         If 0 < CDbl(DicTranslate("К12_OO")) And CDbl(DicTranslate("К12_OO")) < 1 Then
-            K1_umnogenie_00 *= CDbl(DicTranslate("К12_OO"))
+            K1_umnogenie_OO *= CDbl(DicTranslate("К12_OO"))
         End If
-        Dim Kch_00 As Double = summ_К2_6_00 * K1_umnogenie_00
+        Dim Kch_OO As Double = summ_К2_6_OO * K1_umnogenie_OO
 
         ' Same rule as the ТЗ block, over the _IO keys.
         Dim summ_К2_6_IO As Double = 1
@@ -2016,7 +2016,7 @@ Partial Public Class Form_estimates
 
         Кч_ТЗ.Text = Kch_tz
         Кч_ОР.Text = Kch_OR
-        Кч_ОО.Text = Kch_00
+        Кч_ОО.Text = Kch_OO
         Кч_ИО.Text = Kch_IO
         Кч_ТО.Text = Kch_TO
         Кч_МО.Text = Kch_MO
