@@ -21,7 +21,6 @@ Partial Public Class Form_estimates
         ' ПО scores. Every cell is text. Numbers are converted to strings on assignment and parsed
         ' back by CDbl or CInt, both in the current culture.
         Dim matrix(10000, 11) As String
-        Dim error_bd As Boolean = False
         Dim access_bd As New Class_access_bd
         ' Starts at −1 and is incremented before every write, so it always points at the last
         ' filled row. Its final value is the row count minus one, which is the bound of the grid

@@ -24,7 +24,6 @@ Partial Public Class Form_estimates
             System.Windows.Forms.DataGridViewComboBoxCell()
         Dim f_4_ob_nov_teh_5 As New  _
             System.Windows.Forms.DataGridViewComboBoxCell()
-        Dim connect_BD_error As Boolean = False
         Dim access_BD As New Class_access_bd
         Кдог_з_Знач.Value = 0.8
         Me.ед_измерения_ресурса = ""
@@ -39,9 +38,7 @@ Partial Public Class Form_estimates
             Dim chk_boxs_Vibor1, chk_boxs_Vibor2, chk_boxs_Vibor3 As DataGridViewCheckBoxColumn
             Dim btn_descr As DataGridViewButtonColumn
             Dim chk_razrab_dok As DataGridViewCheckBoxColumn
-            Dim i, j, k, rowcount_DG_PK5_1, rowcount_DG_PK5_2,
-                rowcount_DG_PK5_3, t, kol_left_data_grid_view,
-                             kol_right_data_grid_view As Integer
+            Dim i, k, kol_left_data_grid_view, kol_right_data_grid_view As Integer
 
             DG_2TOU.Columns(0).ReadOnly = True
             ' Columns 2-5 hold UInt16 values. Entries outside 0..65535 or non-numeric text fail

@@ -1,7 +1,4 @@
-Imports GREENSMETA.DB
 Imports System.Math
-Imports GREENSMETA.AnimatedThread
-Imports GREENSMETA.Form_otchet
 
 Partial Public Class Form_estimates
     Inherits System.Windows.Forms.Form
