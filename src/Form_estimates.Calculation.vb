@@ -905,8 +905,7 @@ Partial Public Class Form_estimates
             Next
             ' DG_PK5_3 row 0 applies to all seven parts, and rows 1 to 5 (the loop below) apply
             ' only to ТЗ and ТО. So this grid needs at least six rows.
-            index_dgv = -1
-            index_dgv += 1
+            index_dgv = 0
             index_matrix += 1
             matrix(index_matrix, 0) = DG_PK5_3.Rows(index_dgv).Cells("oboznachenie").Value.ToString
             matrix(index_matrix, 1) = DG_PK5_3.Rows(index_dgv).Cells("koef").Value.ToString

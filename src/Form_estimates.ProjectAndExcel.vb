@@ -2,14 +2,9 @@ Partial Public Class Form_estimates
     Inherits System.Windows.Forms.Form
 
     Public Sub kolontituli(apl, WS)
-        Dim val_k As Object, val_dat As String
+        Dim val_dat As String
 
-        val_k = GC_DLL.reklama1 & vbLf & GC_DLL.reklama2
-
-
-        val_dat = ""
-
-        val_dat = val_k
+        val_dat = GC_DLL.reklama1 & vbLf & GC_DLL.reklama2
         ' Any failing property is skipped and the rest are still applied.
         On Error Resume Next
 
