@@ -168,7 +168,6 @@ Partial Public Class Form_estimates
         For i As Integer = 0 To DG_2TOU.RowCount - 2
             DG_2TOU.Rows(i).Cells(0).Value = i + 1
         Next
-        raschet_koef2()
         En_Ev = True
         DG_2TOU_CellValueChanged(Nothing, Nothing)
     End Sub
